@@ -1,0 +1,23 @@
+Public Class frmAbout
+    Inherits System.Windows.Forms.Form
+
+    Private Sub frmDWabout_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        Dim myAssembly As System.Reflection.Assembly = System.Reflection.Assembly.GetExecutingAssembly()
+        Dim myAssemblyName As System.Reflection.AssemblyName = myAssembly.GetName()
+        lblCR.Text = "Copyright © 2004 - LorraTec"
+        lblVersion.Text = "Version: " & myAssemblyName.Version.ToString
+        Dim myNotes As String = "This application may be copied and shared with anyone."
+        lblNotes.Text = myNotes
+    End Sub
+
+    Private Sub btnOK_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnOK.Click
+        SNDFX(2)
+        closeMe()
+    End Sub
+    ''' <summary>
+    ''' Hides instead of closing, so the form instance stays usable and Load does not rerun.
+    ''' </summary>
+    Public Sub closeMe()
+        Hide()
+    End Sub
+End Class
