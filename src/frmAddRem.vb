@@ -26,12 +26,14 @@ Public Class frmAddRem
 
     Private Sub chkRepeat_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chkRepeat.CheckedChanged
         gbxRules.Enabled = chkRepeat.Checked
+        EVI.evRepeats = chkRepeat.Checked
     End Sub
 
     Private Sub cboType_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cboType.SelectedIndexChanged
         ' eventTypes is 1-based, as listEventTypes shows, while the combo index is 0-based.
-        ' FromFile throws if no image exists for that type.
-        picType.Image = System.Drawing.Image.FromFile(imagePath & eventTypes(cboType.SelectedIndex + 1) & ".bmp")
+        ' The image is read through a stream, which takes the same paths as FileOpen; it throws if
+        ' no image exists for that type.
+        picType.Image = System.Drawing.Image.FromStream(System.IO.File.OpenRead(imagePath & eventTypes(cboType.SelectedIndex + 1) & ".bmp"))
     End Sub
     Private Sub cbxRecurrence_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cbxRecurrence.SelectedIndexChanged
         ' Guards against an index of -1, which would otherwise be stored as a rule value.
@@ -59,6 +61,7 @@ Public Class frmAddRem
 
     Private Sub dtpUntil_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles dtpUntil.ValueChanged
         txtUntil.Text = Format(dtpUntil.Value, "dddd, MMMM d, yyyy")
+        EVI.evEndDate = dtpUntil.Value
     End Sub
 
     Private Sub frmAddRem_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
@@ -68,6 +71,18 @@ Public Class frmAddRem
         Me.Icon = New System.Drawing.Icon(iconFile)
         ' The types must be listed before listCurrentSettings, or SelectedItem finds no match.
         listEventTypes()
+        ' Setting these fires the SelectedIndexChanged handlers, which seeds the EVI rule fields
+        ' with each list's first choice; the lines below seed the rest from the form's own controls.
+        ' An edit then shows the reminder's own settings.
+        cbxRecurrence.SelectedIndex = 0
+        cbxFrequency.SelectedIndex = 0
+        cbxOrder.SelectedIndex = 0
+        cbxDay.SelectedIndex = 0
+        cbxPeriod.SelectedIndex = 0
+        chkRepeat_CheckedChanged(chkRepeat, e)
+        rbtRepeat_CheckedChanged(rbtRepeat, e)
+        rbtNoEnd_CheckedChanged(rbtNoEnd, e)
+        EVI.evEndDate = dtpUntil.Value
         If PF.editRem Then
             lblDate.Text = Format(DWI.selectedDate, "dddd, MMMM dd, yyy")
             listCurrentSettings(RemI.reminderNum)
@@ -83,20 +98,17 @@ Public Class frmAddRem
             btnUpdate.Text = "Add"
         End If
         dtpNewDate.Visible = PF.viewAllRem
-        ' Setting these fires the SelectedIndexChanged handlers, which seeds the EVI rule fields
-        ' with each list's first choice.
-        cbxRecurrence.SelectedIndex = 0
-        cbxFrequency.SelectedIndex = 0
-        cbxOrder.SelectedIndex = 0
-        cbxDay.SelectedIndex = 0
-        cbxPeriod.SelectedIndex = 0
     End Sub
 
     Private Sub picDonate_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles picDonate.Click
         System.Diagnostics.Process.Start("https://www.paypal.com/cgi-bin/webscr?cmd=_xclick&business=payee%40mail%2eexample&item_name=Date%20Wizard&item_number=DW001&no_shipping=0&no_note=1&tax=0&currency_code=USD&lc=US&bn=PP%2dDonationsBF&charset=UTF%2d8")
     End Sub
 
+    ''' <summary>
+    ''' Rule set 0 repeats by recurrence and frequency, rule set 1 on the n-th day of a period.
+    ''' </summary>
     Private Sub rbtRepeat_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles rbtRepeat.CheckedChanged
+        EVI.evRuleSet = IIf(rbtRepeat.Checked, 0, 1)
         If rbtRepeat.Checked Then
             cbxRecurrence.Visible = True
             cbxFrequency.Visible = True
@@ -181,6 +193,18 @@ Public Class frmAddRem
         remMinute = RemI.reminderLength(myNum).Minute
         dtpLength.Value = New Date(2000, 1, 1, remHour, remMinute, 0)
         chkAllDay.Checked = RemI.reminderAllDay(myNum)
+        ' Setting the controls fires their handlers, which carry the rule into EVI.
+        If EVI.eventRepeats(myNum) Then
+            chkRepeat.Checked = True
+            RbtRepeatOn.Checked = EVI.eventRuleSet(myNum) <> 0
+            cbxRecurrence.SelectedIndex = EVI.eventRecurrence(myNum)
+            cbxFrequency.SelectedIndex = EVI.eventFrequency(myNum)
+            cbxOrder.SelectedIndex = EVI.eventOrder(myNum)
+            cbxDay.SelectedIndex = EVI.eventDay(myNum)
+            cbxPeriod.SelectedIndex = EVI.eventPeriod(myNum)
+            rbtUntil.Checked = Not EVI.eventNoEnd(myNum)
+            dtpUntil.Value = EVI.eventEndDate(myNum)
+        End If
     End Sub
 
     ''' <summary>
@@ -210,6 +234,9 @@ Public Class frmAddRem
         RemI.reminderTime(myNum + 1) = RemI.reminderTime(myNum)
         RemI.reminderLength(myNum + 1) = RemI.reminderLength(myNum)
         RemI.reminderNote(myNum + 1) = RemI.reminderNote(myNum)
+        RemI.alerted(0, myNum + 1) = RemI.alerted(0, myNum)
+        RemI.alerted(1, myNum + 1) = RemI.alerted(1, myNum)
+        RemI.alerted(2, myNum + 1) = RemI.alerted(2, myNum)
         EVI.eventRepeats(myNum + 1) = EVI.eventRepeats(myNum)
         EVI.eventRuleSet(myNum + 1) = EVI.eventRuleSet(myNum)
         EVI.eventRecurrence(myNum + 1) = EVI.eventRecurrence(myNum)
@@ -228,6 +255,9 @@ Public Class frmAddRem
         RemI.reminderTime(myNum) = RemI.remTime
         RemI.reminderLength(myNum) = RemI.remLength
         RemI.reminderNote(myNum) = RemI.remNote
+        RemI.alerted(0, myNum) = False
+        RemI.alerted(1, myNum) = False
+        RemI.alerted(2, myNum) = False
         EVI.eventRepeats(myNum) = EVI.evRepeats
         EVI.eventRuleSet(myNum) = EVI.evRuleSet
         EVI.eventRecurrence(myNum) = EVI.evRecurrence

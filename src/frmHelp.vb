@@ -88,32 +88,32 @@ Partial Public Class frmHelp
 
 	' Read the Help pages
 	Public Sub readPages()
-		' Every level is scanned for the selected node without stopping at a match, so if several
-		' match, the last Navigate wins.
+		' Every level is scanned for the selected node. Each entry is reached through the parents its
+		' location columns hold, so only the selected node's own page is opened.
 		Dim i, j, k As Short
 		Dim X1, X2 As Exception
 		For i = 0 To HP.numMainNodes - 1
 			If (trvHelp.SelectedNode Is trvHelp.Nodes.Item(i)) Then
 				webHelp.Navigate(helpPath & HP.mainPage(i))
 			End If
-			For j = 0 To HP.numSubNodes_1 - 1
-				' Not every main node has a child at this index, so the out-of-range error is
-				' swallowed and the scan goes on.
-				Try
-					If (trvHelp.SelectedNode Is trvHelp.Nodes.Item(i).Nodes.Item(HP.locSubNode_1(j, 1))) Then
-						webHelp.Navigate(helpPath & HP.subPage_1(j))
-					End If
-				Catch X1
-				End Try
-				For k = 0 To HP.numSubNodes_2 - 1
-					Try
-						If (trvHelp.SelectedNode Is trvHelp.Nodes.Item(i).Nodes.Item(HP.locSubNode_1(j, 1)).Nodes.Item(HP.locSubNode_2(k, 2))) Then
-							webHelp.Navigate(helpPath & HP.subPage_2(k))
-						End If
-					Catch X2
-					End Try
-				Next k
-			Next j
 		Next i
+		For j = 0 To HP.numSubNodes_1 - 1
+			' An entry whose parent has no child at its index throws an out-of-range error, which
+			' is swallowed so the scan goes on.
+			Try
+				If (trvHelp.SelectedNode Is trvHelp.Nodes.Item(HP.locSubNode_1(j, 0)).Nodes.Item(HP.locSubNode_1(j, 1))) Then
+					webHelp.Navigate(helpPath & HP.subPage_1(j))
+				End If
+			Catch X1
+			End Try
+		Next j
+		For k = 0 To HP.numSubNodes_2 - 1
+			Try
+				If (trvHelp.SelectedNode Is trvHelp.Nodes.Item(HP.locSubNode_2(k, 0)).Nodes.Item(HP.locSubNode_2(k, 1)).Nodes.Item(HP.locSubNode_2(k, 2))) Then
+					webHelp.Navigate(helpPath & HP.subPage_2(k))
+				End If
+			Catch X2
+			End Try
+		Next k
 	End Sub
 End Class

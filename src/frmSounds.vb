@@ -53,7 +53,7 @@ Public Class frmSounds
         For nextSound = 1 To numSounds
             cboSounds.Items.Add(alertSounds(nextSound))
         Next
-        cboSounds.Text = CStr(cboSounds.Items(DWP.alertSound))
+        cboSounds.Text = CStr(cboSounds.Items(DWP.alertSound - 1))
     End Sub
 
 End Class

@@ -46,7 +46,7 @@ End Class
 ''' </summary>
 Public Class registryData
     Dim Key As RegistryKey
-    Const RegistryPath As String = "Software\LorraTec\DateWizard\"
+    Public Const RegistryPath As String = "Software\LorraTec\DateWizard\"
     Public Property remFileLoc() As String
         Get
             ' When no location has been saved, the value of defRemFile is returned instead.

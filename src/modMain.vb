@@ -94,6 +94,27 @@ Module modMain
 
     Public HP As helpPages
 
+    Public Sub Main()
+        openWizard()
+        Application.Run(New frmDateWizard())
+    End Sub
+
+    ''' <summary>
+    ''' Opens both registry keys, then loads the settings and lists that the windows read.
+    ''' </summary>
+    Public Sub openWizard()
+        myKey = Registry.CurrentUser.CreateSubKey(registryData.RegistryPath)
+        masterKey = Registry.LocalMachine.CreateSubKey(registryData.RegistryPath)
+        openPrefs()
+        openEventTypes()
+        openAlertSounds()
+        openEmails()
+        openServer()
+        openVAstyle()
+        openReminders()
+        openNodes()
+    End Sub
+
     ''' <summary>
     ''' Resizes every per-reminder array to numReminders, keeping existing entries. Growing adds
     ''' empty slots at the end and shrinking drops the last ones. Call it after any change to
@@ -149,6 +170,18 @@ Module modMain
                 RemI.reminderTime(c) = RemI.reminderTime(c + 1)
                 RemI.reminderLength(c) = RemI.reminderLength(c + 1)
                 RemI.reminderNote(c) = RemI.reminderNote(c + 1)
+                RemI.alerted(0, c) = RemI.alerted(0, c + 1)
+                RemI.alerted(1, c) = RemI.alerted(1, c + 1)
+                RemI.alerted(2, c) = RemI.alerted(2, c + 1)
+                EVI.eventRepeats(c) = EVI.eventRepeats(c + 1)
+                EVI.eventRuleSet(c) = EVI.eventRuleSet(c + 1)
+                EVI.eventRecurrence(c) = EVI.eventRecurrence(c + 1)
+                EVI.eventFrequency(c) = EVI.eventFrequency(c + 1)
+                EVI.eventOrder(c) = EVI.eventOrder(c + 1)
+                EVI.eventDay(c) = EVI.eventDay(c + 1)
+                EVI.eventPeriod(c) = EVI.eventPeriod(c + 1)
+                EVI.eventNoEnd(c) = EVI.eventNoEnd(c + 1)
+                EVI.eventEndDate(c) = EVI.eventEndDate(c + 1)
             Next c
         End If
 
@@ -232,7 +265,8 @@ Module modMain
 
     ''' <summary>
     ''' Reads one reminder's repeat rule. Rule set 0 stores recurrence and frequency, and any other
-    ''' value stores order, day and period. This must mirror writeRules field for field.
+    ''' value stores order, day and period; both end with the no-end flag and the end date. This must
+    ''' mirror writeRules field for field.
     ''' </summary>
     Public Sub InputRules(ByVal fn As Short, ByVal intX As Short)
         Input(fn, EVI.eventRuleSet(intX))
@@ -246,6 +280,8 @@ Module modMain
                 Input(fn, EVI.eventDay(intX))      ' Which day of the week
                 Input(fn, EVI.eventPeriod(intX))   ' The interval requested (year, month)
         End Select
+        Input(fn, EVI.eventNoEnd(intX))
+        Input(fn, EVI.eventEndDate(intX))
 
     End Sub
 
@@ -306,6 +342,8 @@ Module modMain
                 Write(fn, EVI.eventDay(intX))      ' Which day of the week
                 Write(fn, EVI.eventPeriod(intX))   ' The interval requested (year, month)
         End Select
+        Write(fn, EVI.eventNoEnd(intX))
+        Write(fn, EVI.eventEndDate(intX))
 
     End Sub
 
@@ -575,15 +613,15 @@ Module modMain
     End Sub
 
     ''' <summary>
-    ''' Uses the master path when masterFile is set and the per-user path otherwise. An absent value
-    ''' gives an empty path.
+    ''' Uses the master path when masterFile is set and the per-user path otherwise. An absent master
+    ''' value gives an empty path, and an absent per-user value gives defRemFile.
     ''' </summary>
     Public Sub openRemFile()
         ' Check to see if user is using a Master File...
         If DWP.masterFile Then
             DWI.rFile = CStr(masterKey.GetValue("masterFileLoc", ""))
         Else
-            DWI.rFile = CStr(myKey.GetValue("remFileLoc", ""))
+            DWI.rFile = RegData.remFileLoc
         End If
 
         ' A non-empty path resets the count so that the file load starts from nothing.
