@@ -795,6 +795,9 @@ Module modMain
             Input(fn, HP.subPage_2(c))
         Next c
 
+        ' Close the file
+        FileClose(fn)
+
     End Sub
 
     ''' <summary>

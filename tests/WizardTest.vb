@@ -11,7 +11,7 @@ Public MustInherit Class WizardTest
     Protected Sub New()
         ' Under the test host the program's folder is the test's own, so the paths built from
         ' AppPath are moved there.
-        Dim here As String = Path.GetDirectoryName(New Uri(GetType(WizardTest).Assembly.CodeBase).LocalPath)
+        Dim here As String = Path.GetDirectoryName(GetType(WizardTest).Assembly.Location)
         Dim hostPath As String = AppPath
         For Each fld As Reflection.FieldInfo In GetType(modMain).GetFields()
             Dim value As String = TryCast(fld.GetValue(Nothing), String)
@@ -25,9 +25,11 @@ Public MustInherit Class WizardTest
     End Sub
 
     Public Sub Dispose() Implements IDisposable.Dispose
+        Application.DoEvents()
         For Each f As Form In Application.OpenForms.Cast(Of Form).ToList()
             f.Dispose()
         Next
+        Application.DoEvents()
         File.Delete(Path.Combine(AppPath, "files", "reminders.txt"))
         For Each f As String In shipped.Keys
             File.WriteAllBytes(f, shipped(f))
