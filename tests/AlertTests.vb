@@ -85,7 +85,7 @@ Public Class AlertTests
             Dim shown As List(Of frmVisualAlert) = Application.OpenForms.OfType(Of frmVisualAlert).Where(Function(f) f.Visible).ToList()
             Assert.Single(shown)
             Assert.Contains("Event: Meeting", shown(0).lblRemData.Text)
-            openReminders()
+            reopenReminders()
             Assert.Equal({True, True, True}, {RemI.alerted(0, 1), RemI.alerted(1, 1), RemI.alerted(2, 1)})
             Assert.Equal({False, False, False}, {RemI.alerted(0, 2), RemI.alerted(1, 2), RemI.alerted(2, 2)})
         Finally

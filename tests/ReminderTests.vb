@@ -32,14 +32,16 @@ Public Class ReminderTests
                                              add.txtRemNote.Text = "later"
                                          End Sub)
         main.mnuAdd.PerformClick()
+        RemI.alerted(1, 1) = True
         addReminder(Today.AddDays(10), "sooner")
 
         Assert.NotNull(picture)
-        openReminders()
+        reopenReminders()
         Assert.Equal(2S, RemI.numReminders)
         Assert.Equal({"sooner", "later"}, {RemI.reminderNote(1), RemI.reminderNote(2)})
         Assert.Equal(Today.AddDays(10), RemI.reminderDate(1))
         Assert.Equal("Birthday", RemI.reminderType(2))
+        Assert.Equal({False, True}, {RemI.alerted(1, 1), RemI.alerted(1, 2)})
         Assert.Contains(Today.AddDays(20), main.calMain.BoldedDates)
     End Sub
 
@@ -62,7 +64,7 @@ Public Class ReminderTests
                                                           End Sub)
         addReminder(Today.AddDays(3), "once")
 
-        openReminders()
+        reopenReminders()
         Assert.Equal({True, True, False}, {EVI.eventRepeats(1), EVI.eventRepeats(2), EVI.eventRepeats(3)})
         Assert.Equal({0S, 2S, 3S}, {EVI.eventRuleSet(1), EVI.eventRecurrence(1), EVI.eventFrequency(1)})
         Assert.False(EVI.eventNoEnd(1))
@@ -101,7 +103,7 @@ Public Class ReminderTests
                         End Sub)
 
         Assert.Equal(3, listed)
-        openReminders()
+        reopenReminders()
         Assert.Equal({"first", "middle, edited", "last"}, {RemI.reminderNote(1), RemI.reminderNote(2), RemI.reminderNote(3)})
         Assert.True(EVI.eventRepeats(2))
         Assert.Equal({1S, 3S}, {EVI.eventRuleSet(2), EVI.eventDay(2)})
@@ -124,7 +126,7 @@ Public Class ReminderTests
                             view.btnDelete.PerformClick()
                         End Sub)
 
-        openReminders()
+        reopenReminders()
         Assert.Equal({"first", "last"}, {RemI.reminderNote(1), RemI.reminderNote(2)})
         Assert.Equal({False, True}, {EVI.eventRepeats(1), EVI.eventRepeats(2)})
         Assert.Equal(1S, EVI.eventRuleSet(2))
@@ -147,7 +149,7 @@ Public Class ReminderTests
             displayAddForm()
         Next
         Assert.Equal({"No Event Type!", "No Reminder Note!"}, warnings)
-        openReminders()
+        reopenReminders()
         Assert.Equal(0S, RemI.numReminders)
     End Sub
 End Class

@@ -54,6 +54,13 @@ Public MustInherit Class WizardTest
         tmr.Start()
     End Sub
 
+    ' Reads the reminder file back into emptied lists, as the next start does.
+    Protected Shared Sub reopenReminders()
+        RemI.numReminders = 0
+        reDimReminders()
+        openReminders()
+    End Sub
+
     Protected Shared Function shownForm(Of T As Form)() As T
         Return Application.OpenForms.OfType(Of T).LastOrDefault(Function(f) f.Visible)
     End Function
