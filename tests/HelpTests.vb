@@ -10,7 +10,7 @@ Public Class HelpTests
         Dim pages As New List(Of String)
         For Each topic As TreeNode In {help.trvHelp.Nodes(0), help.trvHelp.Nodes(0).Nodes(0), help.trvHelp.Nodes(0).Nodes(0).Nodes(0), help.trvHelp.Nodes(1).Nodes(0).Nodes(0)}
             help.trvHelp.SelectedNode = topic
-            pages.Add(help.webHelp.Text.Split(ControlChars.Cr)(0))
+            pages.Add(help.webHelp.Lines(0))
         Next
         Assert.Equal({"Getting Started", "Adding a Reminder", "Repeating Reminders", "E-mail Server"}, pages)
     End Sub

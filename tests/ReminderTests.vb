@@ -23,8 +23,7 @@ Public Class ReminderTests
 
     <Fact>
     Public Sub AddedReminderIsSavedInDateOrderReadBackAndBold()
-        Dim main As New frmDateWizard()
-        main.Show()
+        Dim main As frmDateWizard = showMain()
         Dim picture As System.Drawing.Image = Nothing
         answerAddForm(Today.AddDays(20), Sub(add)
                                              add.cboType.SelectedIndex = 1

@@ -10,8 +10,8 @@ Public Class StartTests
         Assert.Equal(2S, HP.numMainNodes)
         Assert.Equal(2S, HP.numSubNodes_2)
 
-        Dim main As New frmDateWizard()
-        main.Show()
+        DWP.showExitForm = True
+        Dim main As frmDateWizard = showMain()
         Assert.True(main.Visible)
         Assert.Equal(Today, DWI.selectedDate)
         Assert.Equal(Today.Day.ToString, DWI.selectedDay)
@@ -28,5 +28,30 @@ Public Class StartTests
         Assert.Equal({"frmAddRem", "frmViewRem", "frmViewRem", "frmEmails", "frmServer", "frmSounds", "frmVisualSetup", "frmAbout", "frmExitWarn"}, opened)
         Assert.NotNull(shownForm(Of frmHelp)())
         Assert.True(main.Visible)
+    End Sub
+
+    <Fact>
+    Public Sub ClosingHidesToTheTrayAndBothWarningsKeepTheirChoice()
+        Dim main As frmDateWizard = showMain()
+        DWP.exitClick = False
+        DWP.showSysForm = True
+        DWP.showExitForm = True
+        whenShown(Function(f) TypeOf f Is frmSystrayWarn, Sub(f)
+                                                             CType(f, frmSystrayWarn).chkShow.Checked = False
+                                                             CType(f, frmSystrayWarn).btnOk.PerformClick()
+                                                         End Sub)
+        main.Close()
+        Assert.False(main.Visible)
+
+        main.Show()
+        whenShown(Function(f) TypeOf f Is frmExitWarn, Sub(f)
+                                                          CType(f, frmExitWarn).chkShow.Checked = False
+                                                          CType(f, frmExitWarn).btnNo.PerformClick()
+                                                      End Sub)
+        main.mnuExit.PerformClick()
+        Assert.True(main.Visible)
+        openPrefs()
+        Assert.False(DWP.showSysForm)
+        Assert.False(DWP.showExitForm)
     End Sub
 End Class

@@ -8,6 +8,11 @@ Public MustInherit Class WizardTest
 
     Private shipped As New Dictionary(Of String, Byte())
 
+    ' Mono keeps the user's registry under HOME: the tests get one of their own.
+    Shared Sub New()
+        Environment.SetEnvironmentVariable("HOME", Directory.CreateDirectory(Path.Combine(Path.GetTempPath(), Path.GetRandomFileName())).FullName)
+    End Sub
+
     Protected Sub New()
         ' Under the test host the program's folder is the test's own, so the paths built from
         ' AppPath are moved there.
@@ -21,15 +26,18 @@ Public MustInherit Class WizardTest
             shipped(f) = File.ReadAllBytes(f)
         Next
         File.Delete(Path.Combine(AppPath, "files", "reminders.txt"))
+        RemI = New reminderItem()
+        EVI = New eventItem()
+        PF = New ProgramFlags()
         openWizard()
     End Sub
 
     Public Sub Dispose() Implements IDisposable.Dispose
-        Application.DoEvents()
+        ' Under Mono a disposed form with a menu can still be sent a paint message, which fails.
         For Each f As Form In Application.OpenForms.Cast(Of Form).ToList()
+            f.Menu = Nothing
             f.Dispose()
         Next
-        Application.DoEvents()
         File.Delete(Path.Combine(AppPath, "files", "reminders.txt"))
         For Each f As String In shipped.Keys
             File.WriteAllBytes(f, shipped(f))
@@ -60,6 +68,14 @@ Public MustInherit Class WizardTest
         reDimReminders()
         openReminders()
     End Sub
+
+    ' Under Mono the main window builds its handle again after Load (ShowInTaskbar), once messages run.
+    Protected Shared Function showMain() As frmDateWizard
+        Dim main As New frmDateWizard()
+        main.Show()
+        Application.DoEvents()
+        Return main
+    End Function
 
     Protected Shared Function shownForm(Of T As Form)() As T
         Return Application.OpenForms.OfType(Of T).LastOrDefault(Function(f) f.Visible)

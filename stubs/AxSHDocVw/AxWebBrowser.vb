@@ -50,10 +50,10 @@ Namespace AxSHDocVw
             Navigate(history(0))
         End Sub
 
-        ' The page's text, with its markup left out.
+        ' The page's body text, with its markup left out.
         Private Sub showPage()
-            Dim page As String = File.ReadAllText(history(place))
-            Text = Regex.Replace(Regex.Replace(page, "<[^>]*>", ""), "\n\s*\n\s*", vbCrLf & vbCrLf).Trim()
+            Dim page As String = Regex.Replace(File.ReadAllText(history(place)), "<head>.*</head>|<[^>]*>", "", RegexOptions.Singleline)
+            Text = Regex.Replace(page, "\n\s*\n\s*", vbCrLf & vbCrLf).Trim()
         End Sub
 
         Public Sub BeginInit() Implements ISupportInitialize.BeginInit
