@@ -171,7 +171,9 @@ Public Class frmAddRem
         RemI.remNote = txtRemNote.Text
     End Sub
     Private Sub closeAddForm()
-        ' The form is hidden here, not closed or disposed.
+        ' The form is hidden here, not closed or disposed. Its DialogResult ends ShowDialog, which
+        ' under Mono also enables again the windows beneath; hiding alone leaves them disabled.
+        Me.DialogResult = DialogResult.OK
         Me.Hide()
     End Sub
 

@@ -142,38 +142,42 @@ Public Class frmDateWizard
 
     ''' <summary>
     ''' For each reminder whose time has come (its date, for an all-day one), sends each alert that
-    ''' is switched on and not yet sent, then keeps the alerted flags in the reminder file.
+    ''' is switched on and not yet sent, and keeps the alerted flags in the reminder file. A flag is
+    ''' set before its alert goes out, so an alert that fails is not tried again.
     ''' </summary>
     Public Sub deliverReminders()
         Dim c, i As Short, delivered As Boolean, f As frmVisualAlert
-        For c = 1 To RemI.numReminders
-            If (RemI.reminderAllDay(c) And RemI.reminderDate(c).Date <= Today) Or (Not RemI.reminderAllDay(c) And RemI.reminderTime(c) <= Now) Then
-                DWI.SR = c
-                If DWP.rmAudio And Not RemI.alerted(0, c) Then
-                    playSound(soundPath & alertSounds(DWP.alertSound) & ".wav")
-                    RemI.alerted(0, c) = True
-                    delivered = True
+        Try
+            For c = 1 To RemI.numReminders
+                If (RemI.reminderAllDay(c) And RemI.reminderDate(c).Date <= Today) Or (Not RemI.reminderAllDay(c) And RemI.reminderTime(c) <= Now) Then
+                    DWI.SR = c
+                    If DWP.rmAudio And Not RemI.alerted(0, c) Then
+                        RemI.alerted(0, c) = True
+                        delivered = True
+                        playSound(soundPath & alertSounds(DWP.alertSound) & ".wav")
+                    End If
+                    If DWP.rmVisual And Not RemI.alerted(1, c) Then
+                        RemI.alerted(1, c) = True
+                        delivered = True
+                        f = New frmVisualAlert()
+                        f.Show()
+                    End If
+                    If DWP.rmEmail And Not RemI.alerted(2, c) Then
+                        RemI.alerted(2, c) = True
+                        delivered = True
+                        ' The mail says what the pop-up says.
+                        f = New frmVisualAlert()
+                        f.setStart()
+                        SmtpMail.SmtpServer = EMI.serverName
+                        For i = 1 To EMI.numEmails
+                            If EMI.selEmails(i) Then SmtpMail.Send(EMI.sendEmailAddr, EMI.myEmails(i), "Date Wizard Reminder", f.lblRemData.Text)
+                        Next i
+                    End If
                 End If
-                If DWP.rmVisual And Not RemI.alerted(1, c) Then
-                    f = New frmVisualAlert()
-                    f.Show()
-                    RemI.alerted(1, c) = True
-                    delivered = True
-                End If
-                If DWP.rmEmail And Not RemI.alerted(2, c) Then
-                    ' The mail says what the pop-up says.
-                    f = New frmVisualAlert()
-                    f.setStart()
-                    SmtpMail.SmtpServer = EMI.serverName
-                    For i = 1 To EMI.numEmails
-                        If EMI.selEmails(i) Then SmtpMail.Send(EMI.sendEmailAddr, EMI.myEmails(i), "Date Wizard Reminder", f.lblRemData.Text)
-                    Next i
-                    RemI.alerted(2, c) = True
-                    delivered = True
-                End If
-            End If
-        Next c
-        If delivered Then saveReminders()
+            Next c
+        Finally
+            If delivered Then saveReminders()
+        End Try
     End Sub
 
 End Class

@@ -17,8 +17,6 @@ Public Class frmViewRem
     Private Sub btnAdd_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnAdd.Click
         SNDFX(3)
         displayAddForm()
-        ' Under Mono frmAddRem, which ends by hiding itself, leaves this dialog disabled.
-        Me.Enabled = True
         If Not PF.remindersListed Then listReminders()
     End Sub
 
@@ -33,7 +31,6 @@ Public Class frmViewRem
             DWI.SR = RemI.reminderNum
             DWI.selectedDate = RemI.reminderDate(RemI.reminderNum)
             displayEditForm()
-            Me.Enabled = True
             If Not PF.remindersListed Then listReminders()
         End If
     End Sub

@@ -47,13 +47,17 @@ Public Class frmVisualAlert
         tmrRem.Enabled = True
     End Sub
 
+    ' Shown by Test, the alert is a dialog: its DialogResult ends ShowDialog, which under Mono also
+    ' enables again the windows beneath; hiding alone leaves them disabled.
     Private Sub btnOK_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnOK.Click
+        Me.DialogResult = DialogResult.OK
         Me.Hide()
     End Sub
 
     Private Sub tmrRem_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tmrRem.Tick
         ' Stopping the timer makes it fire once per Load.
         tmrRem.Enabled = False
+        Me.DialogResult = DialogResult.OK
         Me.Hide()
     End Sub
 #Region "Sub for Setting up the Photo"

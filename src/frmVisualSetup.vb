@@ -129,8 +129,6 @@ Public Class frmVisualSetup
         SNDFX(3)
         Dim frm As New frmVisualAlert
         frm.ShowDialog()
-        ' Under Mono the alert, which ends by hiding itself, leaves this dialog disabled.
-        Me.Enabled = True
     End Sub
 
 End Class

@@ -94,6 +94,25 @@ Public Class AlertTests
     End Sub
 
     <Fact>
+    Public Sub AlertThatFailsIsKeptAsSentAndNotTriedAgain()
+        RemI.numReminders = 1
+        reDimReminders()
+        RemI.reminderDate(1) = Today
+        RemI.reminderTime(1) = Now.AddMinutes(-1)
+        EMI.numEmails = 1
+        EMI.myEmails = {"", "ticked@example.com"}
+        EMI.selEmails = {False, True}
+        EMI.serverName = "localhost"
+        DWP.rmEmail = True
+        Dim main As New frmDateWizard()
+
+        Assert.ThrowsAny(Of Exception)(Sub() main.deliverReminders())
+        main.deliverReminders()
+        reopenReminders()
+        Assert.True(RemI.alerted(2, 1))
+    End Sub
+
+    <Fact>
     Public Sub EmailListAddsRefusesDuplicatesUpdatesRemovesAndSaves()
         Dim f As New frmEmails()
         f.Show()
