@@ -143,10 +143,11 @@ Public Class frmDateWizard
     ''' <summary>
     ''' For each reminder whose time has come (its date, for an all-day one), sends each alert that
     ''' is switched on and not yet sent, and keeps the alerted flags in the reminder file. A flag is
-    ''' set before its alert goes out, so an alert that fails is not tried again.
+    ''' set before its alert goes out, so an alert that fails is not tried again. DWI.SR is put back
+    ''' afterwards, as an edit that is open names its reminder there.
     ''' </summary>
     Public Sub deliverReminders()
-        Dim c, i As Short, delivered As Boolean, f As frmVisualAlert
+        Dim c, i As Short, delivered As Boolean, f As frmVisualAlert, editing As Short = DWI.SR
         Try
             For c = 1 To RemI.numReminders
                 If (RemI.reminderAllDay(c) And RemI.reminderDate(c).Date <= Today) Or (Not RemI.reminderAllDay(c) And RemI.reminderTime(c) <= Now) Then
@@ -176,6 +177,7 @@ Public Class frmDateWizard
                 End If
             Next c
         Finally
+            DWI.SR = editing
             If delivered Then saveReminders()
         End Try
     End Sub

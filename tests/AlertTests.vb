@@ -75,8 +75,10 @@ Public Class AlertTests
         Dim mail As New MailListener()
         Try
             Dim main As New frmDateWizard()
+            DWI.SR = 2
             main.deliverReminders()
             main.deliverReminders()
+            Assert.Equal(2S, DWI.SR)
 
             Assert.Single(mail.Messages)
             Assert.Contains("<ticked@example.com>", mail.Messages(0))
