@@ -1,5 +1,3 @@
-Imports System.Net
-Imports System.Net.Sockets
 
 Public Class AlertTests
     Inherits WizardTest

@@ -2,9 +2,6 @@
 ' Explorer and COM and can't be had here. It shows the text of the local pages it is sent to and
 ' keeps its own history; having no home or search page of its own, it goes to the first page it was
 ' sent to for both.
-Imports System.ComponentModel
-Imports System.IO
-Imports System.Text.RegularExpressions
 
 Namespace AxSHDocVw
     Public Class AxWebBrowser
