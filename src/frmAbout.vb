@@ -15,9 +15,11 @@ Public Class frmAbout
         closeMe()
     End Sub
     ''' <summary>
-    ''' Hides instead of closing, so the form instance stays usable and Load does not rerun.
+    ''' Hides instead of closing, so the form instance stays usable and Load does not rerun. Its
+    ''' DialogResult ends ShowDialog, which under Mono also enables again the windows beneath.
     ''' </summary>
     Public Sub closeMe()
+        DialogResult = DialogResult.OK
         Hide()
     End Sub
 End Class

@@ -86,9 +86,11 @@ Public Class frmServer
     End Sub
 
     ''' <summary>
-    ''' Hides rather than closes, so the instance and its text boxes remain for the next showing.
+    ''' Hides rather than closes, so the instance and its text boxes remain for the next showing. Its
+    ''' DialogResult ends ShowDialog, which under Mono also enables again the windows beneath.
     ''' </summary>
     Public Sub closeMe()
+        Me.DialogResult = DialogResult.OK
         Me.Hide()
     End Sub
 

@@ -19,6 +19,8 @@ Public Class frmSystrayWarn
     Private Sub btnOk_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnOk.Click
         ' Preferences are written only if the checkbox was toggled.
         If checkChanged = True Then savePrefs()
+        ' The DialogResult ends ShowDialog, which under Mono also enables again the windows beneath.
+        Me.DialogResult = DialogResult.OK
         Me.Hide()
     End Sub
 

@@ -121,7 +121,9 @@ Public Class frmVisualSetup
     End Sub
 
     Public Sub CloseMe()
-        ' Hide leaves the form undisposed, so it can be shown again.
+        ' Hide leaves the form undisposed, so it can be shown again. The DialogResult ends ShowDialog,
+        ' which under Mono also enables again the windows beneath.
+        Me.DialogResult = DialogResult.OK
         Me.Hide()
     End Sub
 
