@@ -72,14 +72,14 @@ Public Class frmEmails
 
     ''' <summary>
     ''' ItemCheck fires before the box changes, so an unchecked reading at that position means it is
-    ''' being checked. The flag is written at EMI.emailNum, which the selection handler sets.
+    ''' being checked. The flag is written at the item's own slot, which need not be the selected one.
     ''' </summary>
     Private Sub clbEmail_ItemCheck(ByVal sender As Object, ByVal e As System.Windows.Forms.ItemCheckEventArgs) Handles clbEmail.ItemCheck
 
-        If clbEmail.GetItemChecked(CInt(EMI.emailNum - 1)) = False Then
-            EMI.selEmails(EMI.emailNum) = True
+        If clbEmail.GetItemChecked(e.Index) = False Then
+            EMI.selEmails(e.Index + 1) = True
         Else
-            EMI.selEmails(EMI.emailNum) = False
+            EMI.selEmails(e.Index + 1) = False
         End If
 
     End Sub
@@ -156,9 +156,20 @@ Public Class frmEmails
     Public Sub editAnEmail()
 
         If EMI.emailNum > 0 Then
-            EMI.myEmails(EMI.emailNum) = txtEmail.Text
-            listEmails()
-            selectNone()
+            ' The new address goes through the same checks as Add.
+            emailAdd = txtEmail.Text
+            findEmail()
+            If txtEmail.Text = Nothing Or emailExp.IsMatch(txtEmail.Text) = False Then
+                MessageBox.Show("You have entered an invalid email address", "Invalid Entry!", _
+                                MessageBoxButtons.OK, MessageBoxIcon.Error)
+            ElseIf emailFound Then
+                MessageBox.Show("You have already added this email address.", "Email Found.", _
+                                MessageBoxButtons.OK, MessageBoxIcon.Error)
+            Else
+                EMI.myEmails(EMI.emailNum) = LCase(emailAdd)
+                listEmails()
+                selectNone()
+            End If
         Else
             MessageBox.Show("Please choose an Email to Update.", "No Email Selected!", _
                             MessageBoxButtons.OK, MessageBoxIcon.Error)
@@ -195,13 +206,18 @@ Public Class frmEmails
             toEmail = EMI.myEmails(EMI.emailNum)
             mailSubj = "Test Mail For Date Wizard"
             mailMessage = "This is a test E-mail for your Date Wizard Reminders."
-            ' SmtpServer is shared, so it is set before every send. If Send throws, the exception
-            ' leaves this method and the confirmation is not shown.
-            System.Web.Mail.SmtpMail.SmtpServer = EMI.serverName
-            System.Web.Mail.SmtpMail.Send(sendThis, toEmail, mailSubj, mailMessage)
+            ' SmtpServer is shared, so it is set before every send. If Send throws, the user is told
+            ' why instead of the confirmation.
+            Try
+                System.Web.Mail.SmtpMail.SmtpServer = EMI.serverName
+                System.Web.Mail.SmtpMail.Send(sendThis, toEmail, mailSubj, mailMessage)
 
-            MessageBox.Show("Your test Email has been sent", "Email Sent", MessageBoxButtons.OK, _
-                            MessageBoxIcon.Information)
+                MessageBox.Show("Your test Email has been sent", "Email Sent", MessageBoxButtons.OK, _
+                                MessageBoxIcon.Information)
+            Catch ex As Exception
+                MessageBox.Show("Your test Email could not be sent: " & ex.Message, "Email Not Sent", _
+                                MessageBoxButtons.OK, MessageBoxIcon.Error)
+            End Try
 
         End If
 

@@ -9,6 +9,8 @@ Partial Public Class frmExitWarn
 
         'This call is required by the Windows Form Designer.
         InitializeComponent()
+        ' Checking the box in InitializeComponent fires the handler; only the user's toggle counts.
+        checkChanged = False
     End Sub
 
 	' This is called by the checked property of the Checkbox.

@@ -8,6 +8,8 @@ Public Class frmSystrayWarn
         InitializeComponent()
 
         '´Add any initialization after the InitializeComponent() call
+        ' Checking the box in InitializeComponent fires the handler; only the user's toggle counts.
+        checkChanged = False
 
     End Sub
 

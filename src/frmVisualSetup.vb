@@ -96,8 +96,11 @@ Public Class frmVisualSetup
             ' AutoSize first so the box takes the image's own size, which the scaling below starts
             ' from. StretchImage then fits the image to the reduced box.
             .SizeMode = PictureBoxSizeMode.AutoSize
-            ' Image.FromFile throws if the file is absent or not a readable image.
+            ' Image.FromFile throws if the file is absent or not a readable image. The image it
+            ' replaces is released, with its file.
+            Dim oldPhoto As Image = .Image
             .Image = Image.FromFile(VAI.cPhoto)
+            If oldPhoto IsNot Nothing Then oldPhoto.Dispose()
             .SizeMode = PictureBoxSizeMode.StretchImage
             If .Height > 90 Then
                 ' Scale to at most 90 high, then at most 120 wide, keeping the aspect ratio and
@@ -131,6 +134,7 @@ Public Class frmVisualSetup
         SNDFX(3)
         Dim frm As New frmVisualAlert
         frm.ShowDialog()
+        frm.Dispose()
     End Sub
 
 End Class

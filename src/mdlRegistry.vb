@@ -31,9 +31,13 @@ Public Class regDataAll
 
     Public Sub New()
         MyBase.New()
-        ' The key is opened writable, so this needs write access to the machine-wide hive. It is
-        ' created only when it does not exist yet.
-        Key = Registry.LocalMachine.OpenSubKey(RegistryPath, True)
+        ' The key is opened writable where the user may write the machine-wide hive, and for
+        ' reading elsewhere. It is created only when it does not exist yet.
+        Try
+            Key = Registry.LocalMachine.OpenSubKey(RegistryPath, True)
+        Catch ex As System.Security.SecurityException
+            Key = Registry.LocalMachine.OpenSubKey(RegistryPath)
+        End Try
         If Key Is Nothing Then
             Key = Registry.LocalMachine.CreateSubKey(RegistryPath)
         End If

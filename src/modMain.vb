@@ -104,7 +104,12 @@ Module modMain
     ''' </summary>
     Public Sub openWizard()
         myKey = Registry.CurrentUser.CreateSubKey(registryData.RegistryPath)
-        masterKey = Registry.LocalMachine.CreateSubKey(registryData.RegistryPath)
+        Try
+            masterKey = Registry.LocalMachine.CreateSubKey(registryData.RegistryPath)
+        Catch ex As UnauthorizedAccessException
+            ' A user who may not write the machine-wide hive still reads it.
+            masterKey = Registry.LocalMachine.OpenSubKey(registryData.RegistryPath)
+        End Try
         openPrefs()
         openEventTypes()
         openAlertSounds()

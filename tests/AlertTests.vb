@@ -112,28 +112,37 @@ Public Class AlertTests
         Assert.True(RemI.alerted(2, 1))
     End Sub
 
+    ' Closes the next message box over the given form, keeping its title.
+    Private Shared Sub closeNextBox(ByVal over As Form, ByVal titles As List(Of String))
+        whenShown(Function(box) box IsNot over, Sub(box)
+                                                    titles.Add(box.Text)
+                                                    box.Close()
+                                                End Sub)
+    End Sub
+
     <Fact>
     Public Sub EmailListAddsRefusesDuplicatesUpdatesRemovesAndSaves()
         Dim f As New frmEmails()
         f.Show()
-        Dim refused As String = Nothing
+        Dim refused As New List(Of String)
         For Each address As String In {"Anna@Example.com", "anna@example.com", "bob@example.com"}
-            If address = "anna@example.com" Then whenShown(Function(box) box.Text = "Email Found.", Sub(box)
-                                                                                                       refused = box.Text
-                                                                                                       box.Close()
-                                                                                                   End Sub)
+            If address = "anna@example.com" Then closeNextBox(f, refused)
             f.txtEmail.Text = address
             f.btnAdd.PerformClick()
         Next
-        Assert.Equal("Email Found.", refused)
         Assert.Equal({"anna@example.com", "bob@example.com"}, f.clbEmail.Items.Cast(Of String))
 
+        ' Update checks the address as Add does, and keeps it in lower case.
         f.clbEmail.SelectedIndex = 0
-        f.txtEmail.Text = "carol@example.com"
-        f.btnUpdate.PerformClick()
+        For Each address As String In {"Bob@example.com", "carol@", "Carol@Example.com"}
+            If address <> "Carol@Example.com" Then closeNextBox(f, refused)
+            f.txtEmail.Text = address
+            f.btnUpdate.PerformClick()
+        Next
+        Assert.Equal({"Email Found.", "Email Found.", "Invalid Entry!"}, refused)
         f.clbEmail.SelectedIndex = 1
         f.btnRemove.PerformClick()
-        f.clbEmail.SelectedIndex = 0
+        ' A box ticked while nothing is selected marks its own address.
         f.clbEmail.SetItemChecked(0, True)
         f.btnDone.PerformClick()
 
@@ -142,6 +151,30 @@ Public Class AlertTests
         Assert.Equal(1S, EMI.numEmails)
         Assert.Equal("carol@example.com", EMI.myEmails(1))
         Assert.True(EMI.selEmails(1))
+    End Sub
+
+    <Fact>
+    Public Sub TestMailGoesToTheChosenAddressOrSaysWhyNot()
+        EMI.numEmails = 2
+        EMI.myEmails = {"", "anna@example.com", "bob@example.com"}
+        EMI.selEmails = {False, False, False}
+        EMI.serverName = "localhost"
+        EMI.sendEmailAddr = "wizard@example.com"
+        Dim f As New frmEmails()
+        f.Show()
+        Dim told As New List(Of String)
+        Dim mail As New MailListener()
+        closeNextBox(f, told)
+        f.clbEmail.SelectedIndex = 1
+        f.btnTest.PerformClick()
+        mail.Stop()
+        closeNextBox(f, told)
+        f.clbEmail.SelectedIndex = 1
+        f.btnTest.PerformClick()
+
+        Assert.Equal({"Email Sent", "Email Not Sent"}, told)
+        Assert.Single(mail.Messages)
+        Assert.Contains("<bob@example.com>", mail.Messages(0))
     End Sub
 
     <Fact>
