@@ -11,7 +11,7 @@ Public Class frmAbout
     End Sub
 
     Private Sub btnOK_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnOK.Click
-        SNDFX(2)
+        SNDFX(CLSSND)
         closeMe()
     End Sub
     ''' <summary>

@@ -5,12 +5,12 @@ Public Class frmAddRem
     End Sub
 
     Private Sub btnUpdate_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnUpdate.Click
-        SNDFX(3)
+        SNDFX(BTNSND)
         updateAdd()
     End Sub
 
     Private Sub btnCancel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnCancel.Click
-        SNDFX(2)
+        SNDFX(CLSSND)
         DWI.makeDateBold = False
         closeAddForm()
     End Sub

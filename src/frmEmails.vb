@@ -25,31 +25,31 @@ Public Class frmEmails
 #Region " Button Click Events "
 
     Private Sub btnAdd_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnAdd.Click
-        SNDFX(3)
+        SNDFX(BTNSND)
         addAnEmail()
 
     End Sub
 
     Private Sub btnUpdate_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnUpdate.Click
-        SNDFX(3)
+        SNDFX(BTNSND)
         editAnEmail()
 
     End Sub
 
     Private Sub btnTest_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnTest.Click
-        SNDFX(3)
+        SNDFX(BTNSND)
         testAnEmail()
 
     End Sub
 
     Private Sub btnRemove_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnRemove.Click
-        SNDFX(3)
+        SNDFX(BTNSND)
         removeAnEmail()
 
     End Sub
 
     Private Sub btnDone_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnDone.Click
-        SNDFX(2)
+        SNDFX(CLSSND)
         doneHere()
 
     End Sub

@@ -18,7 +18,7 @@ Public Class frmServer
     ''' when both pass.
     ''' </summary>
     Private Sub btnSave_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSave.Click
-        SNDFX(3)
+        SNDFX(BTNSND)
         PF.emailOK = False
         PF.serverOK = False
         checkEmailAddr()
@@ -32,7 +32,7 @@ Public Class frmServer
     End Sub
 
     Private Sub btnCancel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnCancel.Click
-        SNDFX(2)
+        SNDFX(CLSSND)
         PF.serverOK = False
         closeMe()
     End Sub

@@ -23,13 +23,13 @@ Public Class frmSounds
     ''' Only Keep writes the choice to DWP.alertSound. Cancel leaves the stored sound unchanged.
     ''' </summary>
     Private Sub btnKeep_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnKeep.Click
-        SNDFX(3)
+        SNDFX(BTNSND)
         DWP.alertSound = pickedSound
         Me.Close()
     End Sub
 
     Private Sub btnCancel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnCancel.Click
-        SNDFX(2)
+        SNDFX(CLSSND)
         Me.Close()
     End Sub
 

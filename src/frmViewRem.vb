@@ -15,7 +15,7 @@ Public Class frmViewRem
     End Sub
 
     Private Sub btnAdd_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnAdd.Click
-        SNDFX(3)
+        SNDFX(BTNSND)
         displayAddForm()
         If Not PF.remindersListed Then listReminders()
     End Sub
@@ -25,7 +25,7 @@ Public Class frmViewRem
     ''' reminder again, so both name the chosen reminder.
     ''' </summary>
     Private Sub btnEdit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnEdit.Click
-        SNDFX(3)
+        SNDFX(BTNSND)
         If lvwRem.SelectedItems.Count > 0 Then
             RemI.reminderNum = lvwRem.SelectedItems(0).Tag
             DWI.SR = RemI.reminderNum
@@ -36,7 +36,7 @@ Public Class frmViewRem
     End Sub
 
     Private Sub btnDelete_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnDelete.Click
-        SNDFX(3)
+        SNDFX(BTNSND)
         If lvwRem.SelectedItems.Count > 0 Then
             If DWP.showDelForm Then
                 Dim f As New frmDelWarn()
@@ -49,7 +49,7 @@ Public Class frmViewRem
     End Sub
 
     Private Sub btnClose_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnClose.Click
-        SNDFX(2)
+        SNDFX(CLSSND)
         Me.Close()
     End Sub
 

@@ -13,13 +13,13 @@ Public Class frmVisualSetup
     End Sub
 
     Private Sub btnSave_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSave.Click
-        SNDFX(3)
+        SNDFX(BTNSND)
         Call saveVAstyle()
         CloseMe()
     End Sub
 
     Private Sub btnBrowse_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnBrowse.Click
-        SNDFX(3)
+        SNDFX(BTNSND)
         If ofdVRC.ShowDialog() = DialogResult.OK Then
             If ofdVRC.FileName <> "" Then
                 VAI.cPhoto = ofdVRC.FileName
@@ -29,7 +29,7 @@ Public Class frmVisualSetup
     End Sub
 
     Private Sub btnTTC_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnTTC.Click
-        SNDFX(3)
+        SNDFX(BTNSND)
         cdlVRC.Color = lblTitle.ForeColor
         If cdlVRC.ShowDialog() = DialogResult.OK Then
             lblTitle.ForeColor = cdlVRC.Color
@@ -38,7 +38,7 @@ Public Class frmVisualSetup
     End Sub
 
     Private Sub btnTBC_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnTBC.Click
-        SNDFX(3)
+        SNDFX(BTNSND)
         cdlVRC.Color = lblTitle.BackColor
         If cdlVRC.ShowDialog() = DialogResult.OK Then
             lblTitle.BackColor = cdlVRC.Color
@@ -47,7 +47,7 @@ Public Class frmVisualSetup
     End Sub
 
     Private Sub btnWBC_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnWBC.Click
-        SNDFX(3)
+        SNDFX(BTNSND)
         cdlVRC.Color = panTitle.BackColor
         If cdlVRC.ShowDialog() = DialogResult.OK Then
             panTitle.BackColor = cdlVRC.Color
@@ -56,7 +56,7 @@ Public Class frmVisualSetup
     End Sub
 
     Private Sub btnCancel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnCancel.Click
-        SNDFX(2)
+        SNDFX(CLSSND)
         Call resetStyle()
         CloseMe()
     End Sub
@@ -131,7 +131,7 @@ Public Class frmVisualSetup
     End Sub
 
     Private Sub btnTest_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnTest.Click
-        SNDFX(3)
+        SNDFX(BTNSND)
         Dim frm As New frmVisualAlert
         frm.ShowDialog()
         frm.Dispose()
