@@ -1,7 +1,7 @@
 Public Class frmAbout
     Inherits System.Windows.Forms.Form
 
-    Private Sub frmDWabout_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub frmAbout_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Dim myAssembly As System.Reflection.Assembly = System.Reflection.Assembly.GetExecutingAssembly()
         Dim myAssemblyName As System.Reflection.AssemblyName = myAssembly.GetName()
         lblCR.Text = "Copyright © 2004 - LorraTec"

@@ -30,7 +30,7 @@ Public Class frmDelWarn
 
 #End Region
 
-    Private Sub frmDWdel_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub frmDelWarn_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
         Dim tmpLeft As Short
         Dim tmpTop As Short

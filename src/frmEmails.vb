@@ -54,7 +54,7 @@ Public Class frmEmails
 
     End Sub
 
-    Private Sub frmDWemails_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub frmEmails_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         setStart()
 
     End Sub

@@ -30,7 +30,7 @@ Partial Public Class frmExitWarn
     End Sub
 
 	' The Exit Form should be displayed above the DW icon in the systray.
-    Private Sub frmDWsystray_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub frmExitWarn_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 		Dim X, Y As Short
 		X = DWP.dwLeft
 		' The form sits 5 pixels above the tray icon: with dwTop 700 and Height 150, Y is 545. If

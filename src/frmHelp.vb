@@ -47,7 +47,7 @@ Partial Public Class frmHelp
 	End Sub
 
 	' The form is loading
-	Private Sub frmEZRhelp_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+	Private Sub frmHelp_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
 		loadTreeView()
 		webHelp.Navigate(HP.helpPage)       ' Go to the home page
 		Cursor.Current = Cursors.Default

@@ -94,7 +94,7 @@ Public Class frmServer
         Me.Hide()
     End Sub
 
-    Private Sub frmDWserver_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub frmServer_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ' The fields are filled only when a server name is stored. A stored email address alone is
         ' not shown.
         If EMI.serverName <> "" Then

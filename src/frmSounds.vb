@@ -39,7 +39,7 @@ Public Class frmSounds
         pickedSound = CShort(cboSounds.SelectedIndex + 1)
     End Sub
 
-    Private Sub frmDWsounds_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub frmSounds_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Call setStart()
     End Sub
 

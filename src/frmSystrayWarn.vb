@@ -26,7 +26,7 @@ Public Class frmSystrayWarn
         Me.Hide()
     End Sub
 
-    Private Sub frmDWsystray_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub frmSystrayWarn_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Dim newLeft As Short = DWP.dwLeft
         ' Sits 5 pixels above dwTop. For example, dwTop 300 and Height 200 give 95; a negative
         ' result is replaced by 5.

@@ -41,7 +41,7 @@ Public Class frmVisualAlert
     End Sub
 #End Region
 
-    Private Sub frmDWvisualAlert_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub frmVisualAlert_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         setStart()
         setPhoto()
         tmrRem.Enabled = True

@@ -68,7 +68,7 @@ Public Class frmVisualSetup
         VAI.cBorderStyle = CShort(cboBorderStyle.SelectedIndex)
     End Sub
 
-    Private Sub frmDWvisualSetup_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub frmVisualSetup_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Call setStart()
         Call setPhoto()
     End Sub
