@@ -6,8 +6,7 @@ Public Class frmAbout
         Dim myAssemblyName As System.Reflection.AssemblyName = myAssembly.GetName()
         lblCR.Text = "Copyright © 2004 - LorraTec"
         lblVersion.Text = "Version: " & myAssemblyName.Version.ToString
-        Dim myNotes As String = "This application may be copied and shared with anyone."
-        lblNotes.Text = myNotes
+        lblNotes.Text = "This application may be copied and shared with anyone."
     End Sub
 
     Private Sub btnOK_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnOK.Click

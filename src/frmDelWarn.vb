@@ -44,7 +44,7 @@ Public Class frmDelWarn
             tmpTop = 5
         End If
 
-        Me.Location = New Point(CInt(tmpLeft), CInt(tmpTop))
+        Me.Location = New Point(tmpLeft, tmpTop)
         chkShow.Checked = DWP.showDelForm
 
     End Sub

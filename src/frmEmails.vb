@@ -18,7 +18,7 @@ Public Class frmEmails
     ''' </summary>
     Private emailAdd As String
     Private emailFound As Boolean
-    Private emailExp As New System.Text.RegularExpressions.Regex(("^([\w\-]+\.)*[\w\-]+@([\w\-]+\.)+([\w\-]{2,3})$"))
+    Private emailExp As New System.Text.RegularExpressions.Regex("^([\w\-]+\.)*[\w\-]+@([\w\-]+\.)+([\w\-]{2,3})$")
 
 #End Region
 
@@ -231,7 +231,7 @@ Public Class frmEmails
     Public Sub removeAnEmail()
 
         If EMI.emailNum > 0 Then
-            clbEmail.Items.RemoveAt(CInt(EMI.emailNum - 1))
+            clbEmail.Items.RemoveAt(EMI.emailNum - 1)
             deleteEmail()
             listEmails()
             selectNone()

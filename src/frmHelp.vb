@@ -91,7 +91,6 @@ Partial Public Class frmHelp
 		' Every level is scanned for the selected node. Each entry is reached through the parents its
 		' location columns hold, so only the selected node's own page is opened.
 		Dim i, j, k As Short
-		Dim X1, X2 As Exception
 		For i = 0 To HP.numMainNodes - 1
 			If (trvHelp.SelectedNode Is trvHelp.Nodes.Item(i)) Then
 				webHelp.Navigate(helpPath & HP.mainPage(i))
@@ -104,7 +103,7 @@ Partial Public Class frmHelp
 				If (trvHelp.SelectedNode Is trvHelp.Nodes.Item(HP.locSubNode_1(j, 0)).Nodes.Item(HP.locSubNode_1(j, 1))) Then
 					webHelp.Navigate(helpPath & HP.subPage_1(j))
 				End If
-			Catch X1
+			Catch
 			End Try
 		Next j
 		For k = 0 To HP.numSubNodes_2 - 1
@@ -112,7 +111,7 @@ Partial Public Class frmHelp
 				If (trvHelp.SelectedNode Is trvHelp.Nodes.Item(HP.locSubNode_2(k, 0)).Nodes.Item(HP.locSubNode_2(k, 1)).Nodes.Item(HP.locSubNode_2(k, 2))) Then
 					webHelp.Navigate(helpPath & HP.subPage_2(k))
 				End If
-			Catch X2
+			Catch
 			End Try
 		Next k
 	End Sub

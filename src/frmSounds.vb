@@ -1,6 +1,5 @@
 Public Class frmSounds
     Private pickedSound As Short
-    Private mySound As String
 
     Public Sub New()
         MyBase.New()
@@ -14,8 +13,7 @@ Public Class frmSounds
 
     Private Sub btnPlay_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnPlay.Click
         If pickedSound > -1 Then
-            mySound = soundPath & alertSounds(pickedSound) & ".wav"
-            Call playSound(mySound)
+            Call playSound(soundPath & alertSounds(pickedSound) & ".wav")
         End If
     End Sub
 

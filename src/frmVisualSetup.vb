@@ -88,7 +88,6 @@ Public Class frmVisualSetup
         VAI.oTitleForeColor = VAI.cTitleForeColor
         VAI.oFormBackColor = VAI.cFormBackColor
         VAI.oPhoto = VAI.cPhoto
-        Dim lTest As Short
     End Sub
 
     Public Sub setPhoto()
