@@ -200,9 +200,7 @@ Module modMain
 
         Dim fn As Integer = FreeFile()
 
-#Disable Warning BC42016 ' Conversion from 'Integer' to 'Short' is a narrowing conversion which may result in a runtime exception.
         FileOpen(fn, eventFile, OpenMode.Input)
-#Enable Warning BC42016 ' Conversion from 'Integer' to 'Short' is a narrowing conversion which may result in a runtime exception.
         Input(fn, numEvents)
 
         Dim c As Short
@@ -227,10 +225,8 @@ Module modMain
             ' This picks the file path from the registry before the file is opened.
             openRemFile()
 
-#Disable Warning BC42016 ' Conversion from 'Integer' to 'Short' is a narrowing conversion which may result in a runtime exception.
             fn = FreeFile()
             FileOpen(fn, DWI.rFile, OpenMode.Input)
-#Enable Warning BC42016 ' Conversion from 'Integer' to 'Short' is a narrowing conversion which may result in a runtime exception.
             Input(fn, RemI.numReminders)
 
             ' The arrays must be sized from the count just read, before any entry is read into
@@ -254,9 +250,7 @@ Module modMain
                     ' Rule fields are only in the file when the repeats flag is true. Reading them
                     ' in any other case would shift every later field.
                     If EVI.eventRepeats(c) Then
-#Disable Warning BC42016 ' Conversion from 'Integer' to 'Short' is a narrowing conversion which may result in a runtime exception.
                         Call InputRules(CShort(fn), c)
-#Enable Warning BC42016 ' Conversion from 'Integer' to 'Short' is a narrowing conversion which may result in a runtime exception.
                     End If
                 Next c
             End If
@@ -298,10 +292,8 @@ Module modMain
 
         Dim c As Short, fn As Integer
 
-#Disable Warning BC42016 ' Conversion from 'Integer' to 'Short' is a narrowing conversion which may result in a runtime exception.
         fn = FreeFile()
         FileOpen(fn, DWI.rFile, OpenMode.Output)
-#Enable Warning BC42016 ' Conversion from 'Integer' to 'Short' is a narrowing conversion which may result in a runtime exception.
         ' Write quotes strings and wraps dates and Booleans in # marks, so Input can read each
         ' field back as the same type.
         Write(fn, RemI.numReminders)
@@ -319,9 +311,7 @@ Module modMain
                 Write(fn, EVI.eventRepeats(c))
 
                 If EVI.eventRepeats(c) Then
-#Disable Warning BC42016 ' Conversion from 'Integer' to 'Short' is a narrowing conversion which may result in a runtime exception.
                     Call writeRules(CShort(fn), c)
-#Enable Warning BC42016 ' Conversion from 'Integer' to 'Short' is a narrowing conversion which may result in a runtime exception.
                 End If
             Next
         End If
@@ -359,9 +349,7 @@ Module modMain
     Public Sub openEmails()
 
         Dim fn As Integer = FreeFile(), c As Short
-#Disable Warning BC42016 ' Conversion from 'Integer' to 'Short' is a narrowing conversion which may result in a runtime exception.
         FileOpen(fn, emailFile, OpenMode.Input)
-#Enable Warning BC42016 ' Conversion from 'Integer' to 'Short' is a narrowing conversion which may result in a runtime exception.
         Input(fn, EMI.numEmails)
 
         ' ReDim without Preserve discards the old list. Slot 0 is unused, so a count of 0 still
@@ -383,10 +371,8 @@ Module modMain
 
         Dim c As Short, fn As Integer
 
-#Disable Warning BC42016 ' Conversion from 'Integer' to 'Short' is a narrowing conversion which may result in a runtime exception.
         fn = FreeFile()
         FileOpen(fn, emailFile, OpenMode.Output)
-#Enable Warning BC42016 ' Conversion from 'Integer' to 'Short' is a narrowing conversion which may result in a runtime exception.
         Write(fn, EMI.numEmails)
 
         If EMI.numEmails > 0 Then
@@ -405,9 +391,7 @@ Module modMain
 
         Dim c As Short, fn As Integer
 
-#Disable Warning BC42016 ' Conversion from 'Integer' to 'Short' is a narrowing conversion which may result in a runtime exception.
         fn = FreeFile()
-#Enable Warning BC42016 ' Conversion from 'Integer' to 'Short' is a narrowing conversion which may result in a runtime exception.
         FileOpen(fn, soundsFile, OpenMode.Input)
         Input(fn, numSounds)
 
@@ -425,9 +409,7 @@ Module modMain
 
         Dim fn As Integer
 
-#Disable Warning BC42016 ' Conversion from 'Integer' to 'Short' is a narrowing conversion which may result in a runtime exception.
         fn = FreeFile()
-#Enable Warning BC42016 ' Conversion from 'Integer' to 'Short' is a narrowing conversion which may result in a runtime exception.
         FileOpen(fn, soundFile, OpenMode.Input)
         Input(fn, DWP.alertSound)
 
@@ -437,9 +419,7 @@ Module modMain
 
     Public Sub saveSound()
         Dim fn As Integer
-#Disable Warning BC42016 ' Conversion from 'Integer' to 'Short' is a narrowing conversion which may result in a runtime exception.
         fn = FreeFile()
-#Enable Warning BC42016 ' Conversion from 'Integer' to 'Short' is a narrowing conversion which may result in a runtime exception.
         FileOpen(fn, soundFile, OpenMode.Output)
 
         Write(fn, DWP.alertSound)
@@ -452,9 +432,7 @@ Module modMain
 
         Dim fn As Integer
 
-#Disable Warning BC42016 ' Conversion from 'Integer' to 'Short' is a narrowing conversion which may result in a runtime exception.
         fn = FreeFile()
-#Enable Warning BC42016 ' Conversion from 'Integer' to 'Short' is a narrowing conversion which may result in a runtime exception.
         FileOpen(fn, currentStyleFile, OpenMode.Input)
         Input(fn, VAI.cBorderStyle)
         Input(fn, VAI.cTitleBackColor)
@@ -468,9 +446,7 @@ Module modMain
 
     Public Sub saveVAstyle()
         Dim fn As Integer
-#Disable Warning BC42016 ' Conversion from 'Integer' to 'Short' is a narrowing conversion which may result in a runtime exception.
         fn = FreeFile()
-#Enable Warning BC42016 ' Conversion from 'Integer' to 'Short' is a narrowing conversion which may result in a runtime exception.
         FileOpen(fn, currentStyleFile, OpenMode.Output)
 
         Write(fn, VAI.cBorderStyle)
@@ -681,26 +657,20 @@ Module modMain
         ' form is created.
         PF.editRem = False
         Dim f As New frmAddRem()
-#Disable Warning BC42105 ' Function doesn't return a value on all code paths
         f.ShowDialog()
-#Enable Warning BC42105 ' Function doesn't return a value on all code paths
 
     End Sub
 
     Public Sub displayEditForm()
         PF.editRem = True
         Dim f As New frmAddRem()
-#Disable Warning BC42105 ' Function doesn't return a value on all code paths
         f.ShowDialog()
-#Enable Warning BC42105 ' Function doesn't return a value on all code paths
 
     End Sub
 
     Public Sub displayViewForm()
         Dim f As New frmViewRem()
-#Disable Warning BC42105 ' Function doesn't return a value on all code paths
         f.ShowDialog()
-#Enable Warning BC42105 ' Function doesn't return a value on all code paths
 
     End Sub
 
