@@ -86,7 +86,7 @@ Module modMain
 
     ' Program Flags
     Public PF As ProgramFlags
-    Public WRAP As String = Chr(13) & Chr(10)
+    Public WRAP As String = vbCrLf
 
     Public weekOf As Date
 
@@ -267,20 +267,20 @@ Module modMain
     ''' value stores order, day and period; both end with the no-end flag and the end date. This must
     ''' mirror writeRules field for field.
     ''' </summary>
-    Public Sub InputRules(ByVal fn As Short, ByVal intX As Short)
-        Input(fn, EVI.eventRuleSet(intX))
+    Public Sub InputRules(ByVal fn As Short, ByVal remNum As Short)
+        Input(fn, EVI.eventRuleSet(remNum))
 
-        Select Case EVI.eventRuleSet(intX)
+        Select Case EVI.eventRuleSet(remNum)
             Case 0    ' Repeats on specific days (defined in Recurrence)
-                Input(fn, EVI.eventRecurrence(intX)) ' Specific days (indicated by an integer 2^n of selected days)
-                Input(fn, EVI.eventFrequency(intX))  ' How frequently the event should occur (e.g. every 3 days, weeks or months
+                Input(fn, EVI.eventRecurrence(remNum)) ' Specific days (indicated by an integer 2^n of selected days)
+                Input(fn, EVI.eventFrequency(remNum))  ' How frequently the event should occur (e.g. every 3 days, weeks or months
             Case Else
-                Input(fn, EVI.eventOrder(intX))    ' Which occurrence of the definied days to repeat on
-                Input(fn, EVI.eventDay(intX))      ' Which day of the week
-                Input(fn, EVI.eventPeriod(intX))   ' The interval requested (year, month)
+                Input(fn, EVI.eventOrder(remNum))    ' Which occurrence of the definied days to repeat on
+                Input(fn, EVI.eventDay(remNum))      ' Which day of the week
+                Input(fn, EVI.eventPeriod(remNum))   ' The interval requested (year, month)
         End Select
-        Input(fn, EVI.eventNoEnd(intX))
-        Input(fn, EVI.eventEndDate(intX))
+        Input(fn, EVI.eventNoEnd(remNum))
+        Input(fn, EVI.eventEndDate(remNum))
 
     End Sub
 
@@ -325,20 +325,20 @@ Module modMain
     ''' <summary>
     ''' Writes the same fields, in the same order, that InputRules reads for the given rule set.
     ''' </summary>
-    Public Sub writeRules(ByVal fn As Short, ByVal intX As Short)
-        Write(fn, EVI.eventRuleSet(intX))
+    Public Sub writeRules(ByVal fn As Short, ByVal remNum As Short)
+        Write(fn, EVI.eventRuleSet(remNum))
 
-        Select Case EVI.eventRuleSet(intX)
+        Select Case EVI.eventRuleSet(remNum)
             Case 0    ' Repeats on specific days (defined in Recurrence)
-                Write(fn, EVI.eventRecurrence(intX)) ' Specific days (indicated by an integer 2^n of selected days)
-                Write(fn, EVI.eventFrequency(intX))  ' How frequently the event should occur (e.g. every 3 days, weeks or months
+                Write(fn, EVI.eventRecurrence(remNum)) ' Specific days (indicated by an integer 2^n of selected days)
+                Write(fn, EVI.eventFrequency(remNum))  ' How frequently the event should occur (e.g. every 3 days, weeks or months
             Case Else
-                Write(fn, EVI.eventOrder(intX))    ' Which occurrence of the definied days to repeat on
-                Write(fn, EVI.eventDay(intX))      ' Which day of the week
-                Write(fn, EVI.eventPeriod(intX))   ' The interval requested (year, month)
+                Write(fn, EVI.eventOrder(remNum))    ' Which occurrence of the definied days to repeat on
+                Write(fn, EVI.eventDay(remNum))      ' Which day of the week
+                Write(fn, EVI.eventPeriod(remNum))   ' The interval requested (year, month)
         End Select
-        Write(fn, EVI.eventNoEnd(intX))
-        Write(fn, EVI.eventEndDate(intX))
+        Write(fn, EVI.eventNoEnd(remNum))
+        Write(fn, EVI.eventEndDate(remNum))
 
     End Sub
 

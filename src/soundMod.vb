@@ -57,17 +57,17 @@ Module soundMod
     'Considered GLOBAL
     'for quick reference now for disabling sounds quickly.
     '1/25/07 created to prevent unwanted system sounds on system.
-    Sub SNDFX(ByVal num1 As Short)
+    Sub SNDFX(ByVal soundNum As Short)
         ' fxSound(0) starts as Nothing, which compares unequal to "set", so the file names are
         ' filled in on the first call only.
         If fxSound(0) <> "set" Then
             setSounds()
         End If
 
-        ' num1 must be 1 to 5, and values outside 0 to 5 throw IndexOutOfRangeException. Both the
+        ' soundNum must be 1 to 5, and values outside 0 to 5 throw IndexOutOfRangeException. Both the
         ' master switch and the sound's own switch must be on.
-        If useSound(0) And useSound(num1) Then
-            playASound(fxSndPath + fxSound(num1))
+        If useSound(0) And useSound(soundNum) Then
+            playASound(fxSndPath + fxSound(soundNum))
         End If
     End Sub
     'manage sounds
