@@ -8,11 +8,6 @@ Public MustInherit Class WizardTest
 
     Private shipped As New Dictionary(Of String, Byte())
 
-    ' Mono keeps the user's registry under HOME: the tests get one of their own.
-    Shared Sub New()
-        Environment.SetEnvironmentVariable("HOME", Directory.CreateDirectory(Path.Combine(Path.GetTempPath(), Path.GetRandomFileName())).FullName)
-    End Sub
-
     Protected Sub New()
         ' Under the test host the program's folder is the test's own, so the paths built from
         ' AppPath are moved there.
