@@ -6,6 +6,7 @@ Public Class frmDateWizard
     Public Sub New()
         MyBase.New()
         InitializeComponent()
+        Me.ShowInTaskbar = DWP.showInTaskBar
     End Sub
 
     Private Sub frmDateWizard_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
@@ -18,7 +19,6 @@ Public Class frmDateWizard
         Me.ClientSize = calMain.Size
         Me.Opacity = DWP.opacityLevel
         Me.TopMost = DWP.stayOnTop
-        Me.ShowInTaskbar = DWP.showInTaskBar
         Me.Location = New Point(DWP.dwLeft, DWP.dwTop)
         DWI.currentIcon = iconPath & "datewiz" & Today.Day & ".ico"
         Me.Icon = New Icon(DWI.currentIcon)
@@ -72,11 +72,13 @@ Public Class frmDateWizard
     Private Sub mnuEmails_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuEmails.Click
         Dim f As New frmEmails()
         f.ShowDialog()
+        f.Dispose()
     End Sub
 
     Private Sub mnuServer_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuServer.Click
         Dim f As New frmServer()
         f.ShowDialog()
+        f.Dispose()
     End Sub
 
     ' Keep closes the dialog with OK; savePrefs then keeps the chosen sound in sound.txt.

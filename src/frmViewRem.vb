@@ -29,8 +29,10 @@ Public Class frmViewRem
         If lvwRem.SelectedItems.Count > 0 Then
             RemI.reminderNum = lvwRem.SelectedItems(0).Tag
             DWI.SR = RemI.reminderNum
+            Dim pickedDate As Date = DWI.selectedDate
             DWI.selectedDate = RemI.reminderDate(RemI.reminderNum)
             displayEditForm()
+            DWI.selectedDate = pickedDate
             If Not PF.remindersListed Then listReminders()
         End If
     End Sub

@@ -658,6 +658,7 @@ Module modMain
         PF.editRem = False
         Dim f As New frmAddRem()
         f.ShowDialog()
+        f.Dispose()
 
     End Sub
 
@@ -665,6 +666,7 @@ Module modMain
         PF.editRem = True
         Dim f As New frmAddRem()
         f.ShowDialog()
+        f.Dispose()
 
     End Sub
 

@@ -94,16 +94,29 @@ Public Class ReminderTests
                                                  End Sub)
         addReminder(Today.AddDays(15), "last")
 
+        Dim main As frmDateWizard = showMain()
         Dim listed As Integer
         workViewForm(1, Sub(view)
-                            answerAddForm(Today.AddDays(10), Sub(add) add.txtRemNote.Text = "middle, edited")
+                            ' The date handed in stands for the one picked on the calendar before View All.
+                            answerAddForm(Today.AddDays(1), Sub(add)
+                                                                add.txtRemNote.Text = "middle, edited"
+                                                                add.dtpNewDate.Value = Today.AddDays(12)
+                                                            End Sub)
                             view.btnEdit.PerformClick()
                             listed = view.lvwRem.Items.Count
                         End Sub)
+        Dim addedOn As String = Nothing
+        whenShown(Function(f) TypeOf f Is frmAddRem, Sub(f)
+                                                        addedOn = CType(f, frmAddRem).lblDate.Text
+                                                        CType(f, frmAddRem).btnCancel.PerformClick()
+                                                    End Sub)
+        main.mnuAdd.PerformClick()
 
         Assert.Equal(3, listed)
+        Assert.Equal(Format(Today.AddDays(1), "dddd, MMMM dd, yyy"), addedOn)
         reopenReminders()
         Assert.Equal({"first", "middle, edited", "last"}, {RemI.reminderNote(1), RemI.reminderNote(2), RemI.reminderNote(3)})
+        Assert.Equal(Today.AddDays(12), RemI.reminderDate(2))
         Assert.True(EVI.eventRepeats(2))
         Assert.Equal({1S, 3S}, {EVI.eventRuleSet(2), EVI.eventDay(2)})
     End Sub

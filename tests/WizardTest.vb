@@ -64,11 +64,10 @@ Public MustInherit Class WizardTest
         openReminders()
     End Sub
 
-    ' Under Mono the main window builds its handle again after Load (ShowInTaskbar), once messages run.
+    ' Makes and shows the main window, as Application.Run does in Sub Main.
     Protected Shared Function showMain() As frmDateWizard
         Dim main As New frmDateWizard()
         main.Show()
-        Application.DoEvents()
         Return main
     End Function
 
