@@ -107,8 +107,9 @@ Public Class ReminderTests
                         End Sub)
         Dim addedOn As String = Nothing
         whenShown(Function(f) TypeOf f Is frmAddRem, Sub(f)
-                                                        addedOn = CType(f, frmAddRem).lblDate.Text
-                                                        CType(f, frmAddRem).btnCancel.PerformClick()
+                                                        Dim add As frmAddRem = f
+                                                        addedOn = add.lblDate.Text
+                                                        add.btnCancel.PerformClick()
                                                     End Sub)
         main.mnuAdd.PerformClick()
 
